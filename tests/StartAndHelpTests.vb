@@ -1,0 +1,38 @@
+Public Class StartAndHelpTests
+    <Fact>
+    Sub Start_ShowsProductTitleIconPictureAndZero()
+        Using frm = Start()
+            Assert.Equal("MemoCalc", frm.Text)
+            Assert.Equal(New ExecutableInfo().Icon.Size, frm.Icon.Size)
+            Assert.NotNull(CType(Find(frm, "PictureBox1"), PictureBox).Image)
+            Assert.Equal("0.", Shown(frm))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub VersionMenu_OpensModalDialogWithExecutableInfo()
+        Using frm = Start()
+            Dim info As New ExecutableInfo
+            Dim dlg = Modal(Sub() MenuItem(frm, 1).PerformClick())
+            Assert.IsType(Of Form2)(dlg)
+            Assert.Equal("MemoCalc", Find(dlg, "Label1").Text)
+            Assert.Equal("バージョン " & info.FileVersion, Find(dlg, "Label2").Text)
+            Assert.Equal(info.Copyright, Find(dlg, "Label3").Text)
+            Assert.Equal(info.Comments, Find(dlg, "Label4").Text)
+            Assert.NotEmpty(info.Comments)
+            Assert.NotNull(CType(Find(dlg, "PictureBox1"), PictureBox).Image)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub KeyboardMenu_OpensModelessKeyList()
+        Using frm = Start()
+            MenuItem(frm, 0).PerformClick()
+            Dim list = Application.OpenForms.OfType(Of Form3)().Single()
+            Assert.True(list.Visible)
+            Assert.False(list.Modal)
+            Assert.Contains("CTRL+9：選択されているメモリー内容をモニターに表示します (MR)", CType(Find(list, "ListBox1"), ListBox).Items.Cast(Of String)())
+            list.Close()
+        End Using
+    End Sub
+End Class
