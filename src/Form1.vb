@@ -32,7 +32,7 @@ Public Class Form1
         '＊アセンブリ情報からタイトルバーに製品名を表示するには
         'ExecutableInfoにある[欄外ExecutableInfo.ProductName]を[Application.productName]と書いてください*
 
-        cls1 = New CalcEngine
+        Call RefreshReg()   'エンジン生成とメモリー一覧の表示
 
         ' orgFormat reads Omomi and Hyoji_Keta from cls1, so the engine has to exist before this
         ' call.
@@ -1205,11 +1205,10 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' This runs on every Invalidated event of the form and replaces cls1 with a new CalcEngine, so
-    ''' the previous engine's state is no longer referenced. The memory list is rebuilt from the new
-    ''' engine. Form1_Load does not fill ListBox1, yet M+, M- and MC write into it by index.
+    ''' Form1_Load runs this once: it puts a new CalcEngine into cls1 and fills the memory list with
+    ''' one entry per slot, which M+, M- and MC then write into by index.
     ''' </summary>
-    Public Sub RefreshReg() Handles Me.Invalidated
+    Public Sub RefreshReg()
         Dim DESError As Integer
         cls1 = New CalcEngine
         ListBox1.Items.Clear()                          '表示クリア

@@ -6,6 +6,9 @@ Public Class StartAndHelpTests
             Assert.Equal(New ExecutableInfo().Icon.Size, frm.Icon.Size)
             Assert.NotNull(CType(Find(frm, "PictureBox1"), PictureBox).Image)
             Assert.Equal("0.", Shown(frm))
+            Dim slots = CType(Find(frm, "ListBox1"), ListBox)
+            Assert.Equal({"0.", "0."}, slots.Items.Cast(Of String)().Select(Function(s) s.Trim()))
+            Assert.Equal(0, slots.SelectedIndex)
         End Using
     End Sub
 
