@@ -38,4 +38,24 @@ Public Class StartAndHelpTests
             list.Close()
         End Using
     End Sub
+
+    <Fact>
+    Sub HelpMenu_HandsHelpChmToViewer()
+        Dim dir = AppDomain.CurrentDomain.BaseDirectory
+        Dim record = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.txt")
+        Dim viewer = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.sh")
+        IO.File.Delete(record)
+        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" > " & record & vbLf)
+        Process.Start("chmod", "+x " & viewer).WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
+        Environment.CurrentDirectory = dir
+        Using frm = Start()
+            Assert.Null(Modal(Sub() MenuItem(frm, 2).PerformClick()))
+            Dim waited = 0
+            Do Until IO.File.Exists(record) OrElse waited > 5000
+                Threading.Thread.Sleep(100) : waited += 100
+            Loop
+            Assert.Equal(IO.Path.Combine(dir, "Help.chm"), IO.File.ReadAllText(record).Trim())
+        End Using
+    End Sub
 End Class
