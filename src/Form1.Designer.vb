@@ -569,6 +569,7 @@ Partial Class Form1
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(40, 26)
         Me.Label6.TabIndex = 10
+        Me.Label6.UseCompatibleTextRendering = True
         Me.Label6.Text = "Label6" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "abcde"
         Me.Label6.Visible = False
         '
@@ -584,6 +585,10 @@ Partial Class Form1
         Me.btn_Paste.Tag = "クリップボードの値をモニターに貼り付けます"
         Me.btn_Paste.Text = "貼付"
         Me.btn_Paste.UseVisualStyleBackColor = True
+        '
+        'ToolTip1
+        '
+        Me.ToolTip1.ShowAlways = True
         '
         'Form1
         '
