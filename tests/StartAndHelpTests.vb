@@ -6,9 +6,8 @@ Public Class StartAndHelpTests
             Assert.Equal(New ExecutableInfo().Icon.Size, frm.Icon.Size)
             Assert.NotNull(CType(Find(frm, "PictureBox1"), PictureBox).Image)
             Assert.Equal("0.", Shown(frm))
-            Dim slots = CType(Find(frm, "ListBox1"), ListBox)
-            Assert.Equal({"0.", "0."}, slots.Items.Cast(Of String)().Select(Function(s) s.Trim()))
-            Assert.Equal(0, slots.SelectedIndex)
+            Assert.Equal({"0.", "0."}, Slots(frm))
+            Assert.Equal(0, CType(Find(frm, "ListBox1"), ListBox).SelectedIndex)
         End Using
     End Sub
 
@@ -56,6 +55,14 @@ Public Class StartAndHelpTests
                 Threading.Thread.Sleep(100) : waited += 100
             Loop
             Assert.Equal(IO.Path.Combine(dir, "Help.chm"), IO.File.ReadAllText(record).Trim())
+        End Using
+    End Sub
+
+    <Fact>
+    Sub HelpMenu_WithoutHelpChm_Warns()
+        Environment.CurrentDirectory = IO.Path.GetTempPath()
+        Using frm = Start()
+            Assert.Equal("警告", Modal(Sub() MenuItem(frm, 2).PerformClick()).Text)
         End Using
     End Sub
 End Class

@@ -37,6 +37,14 @@ Module Ui
         Return Find(frm, "TextBox1").Text.Trim()
     End Function
 
+    Function Indicator(ByVal frm As Form) As String
+        Return Find(frm, "TextBox3").Text
+    End Function
+
+    Function Slots(ByVal frm As Form) As String()
+        Return CType(Find(frm, "ListBox1"), ListBox).Items.Cast(Of Object)().Select(Function(i) i.ToString().Trim()).ToArray()
+    End Function
+
     Function MenuItem(ByVal frm As Form, ByVal index As Integer) As ToolStripItem
         Return CType(frm.MainMenuStrip.Items(0), ToolStripMenuItem).DropDownItems(index)
     End Function
