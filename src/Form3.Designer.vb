@@ -54,7 +54,7 @@ Partial Class Form3
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(400, 220)
+        Me.ClientSize = New System.Drawing.Size(430, 220)
         Me.Controls.Add(Me.ListBox1)
         Me.Name = "Form3"
         Me.Text = "キーボード一覧"
