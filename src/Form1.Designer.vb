@@ -569,8 +569,8 @@ Partial Class Form1
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(40, 26)
         Me.Label6.TabIndex = 10
-        Me.Label6.UseCompatibleTextRendering = True
         Me.Label6.Text = "Label6" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "abcde"
+        Me.Label6.UseCompatibleTextRendering = True
         Me.Label6.Visible = False
         '
         'btn_Paste
