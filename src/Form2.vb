@@ -4,7 +4,6 @@ Public Class Form2
     '------------------------------------------------------------
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim cls2 As New ExecutableInfo
-        Me.Icon = cls2.Icon
         PictureBox1.Image = cls2.Icon.ToBitmap()
         Label1.Text = cls2.ProductName          '製品名
         Label2.Text = "バージョン " & cls2.FileVersion  'ファイルバージョン
