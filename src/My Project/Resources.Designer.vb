@@ -2,9 +2,6 @@
 ' Resources.resx の厳密に型指定されたリソース クラスです。
 '------------------------------------------------------------------------------
 
-Option Strict On
-Option Explicit On
-
 Namespace My.Resources
 
     Friend Module Resources
