@@ -498,9 +498,6 @@ Public Class Form1
         If cls1.Err Then Exit Sub
         '-----計算結果が99999999999.超えてエラーの場合は何もしない
 
-        'ゼロの場合演算しない
-        If cls1.Hyoji = 0 Then Exit Sub
-
         Schk = Ouka
 
         '直前が＝でない場合にのみ計算を行う

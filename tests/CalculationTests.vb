@@ -29,6 +29,8 @@ Public Class CalculationTests
             Assert.Equal("　－　　　　", Indicator(frm))
             Press(frm, Keys.Escape, Keys.D8, Keys.Divide, Keys.D2, Keys.Multiply, Keys.D3, Keys.Subtract, Keys.D1, Keys.Add)
             Assert.Equal("11.", Shown(frm))
+            Press(frm, Keys.Escape, Keys.D5, Keys.Multiply, Keys.D0, Keys.Add, Keys.D3, Keys.Enter)
+            Assert.Equal("3.", Shown(frm))
         End Using
     End Sub
 
