@@ -1239,6 +1239,7 @@ Public Class Form1
                 ' Trim removes orgFormat's left padding; the commas stay in the copied text.
                 Clipboard.SetText(TextBox1.Text.Trim())
             Case "Paste"
+                If cls1.Err Then Exit Sub   '計算結果がエラーの場合は何もしない
                 Dim Housu As Decimal            '仮数部分の絶対値
 
                 Try
