@@ -328,8 +328,8 @@ Public Class Form1
 
         TextBox1.ForeColor = Color.Black    'ﾓﾆﾀｰの文字色を黒に初期化
 
-        '-----計算結果が99999999999.超えてエラーの場合は何もしない
-        If cls1.Err Then Exit Sub
+        '-----計算結果が99999999999.超えてエラーの場合は何もしない（メモリー選択は除く）
+        If cls1.Err And strButton <> "L" Then Exit Sub
         '-----計算結果が99999999999.超えてエラーの場合は何もしない
 
         Select Case strButton

@@ -35,6 +35,11 @@ Public Class MemoryTests
             Press(frm, Keys.D1, Keys.PageUp)
             Click(frm, "MAC")
             Assert.Equal({"0.", "0."}, Slots(frm))
+            ' A slot clicked while an error shows is the one M+ adds to after the clear.
+            Press(frm, Keys.Control Or Keys.D1, Keys.D7, Keys.Divide, Keys.D0, Keys.Enter)
+            Raise(list, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, second.X + 5, second.Y + 5, 0))
+            Press(frm, Keys.Escape, Keys.D5, Keys.PageUp)
+            Assert.Equal({"0.", "5."}, Slots(frm))
         End Using
     End Sub
 
