@@ -1219,10 +1219,8 @@ Public Class Form1
     Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
         'ヘルプファイルの表示
         Dim hwnd As New Control()
-        Dim filePath As String = "Help.chm"
-        ' The relative path is resolved against the process's current directory, which need not be
-        ' the program's folder.
-        If System.IO.File.Exists("Help.chm") Then
+        Dim filePath As String = System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.chm")
+        If System.IO.File.Exists(filePath) Then
             System.Windows.Forms.Help.ShowHelp(hwnd, filePath)
         Else
             MsgBox("ヘルプファイルが見つかりません。ヘルプファイルは当プログラムと同じ場所に配置してください。", MsgBoxStyle.Critical, Title:="警告")

@@ -44,7 +44,7 @@ Public Class StartAndHelpTests
         Dim record = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.txt")
         Dim viewer = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.sh")
         IO.File.Delete(record)
-        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$PWD/$1"" > " & record & vbLf)
+        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "readlink -f ""$1"" > " & record & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
         Environment.CurrentDirectory = dir
@@ -60,9 +60,14 @@ Public Class StartAndHelpTests
 
     <Fact>
     Sub HelpMenu_WithoutHelpChm_Warns()
-        Environment.CurrentDirectory = IO.Path.GetTempPath()
-        Using frm = Start()
-            Assert.Equal("警告", Modal(Sub() MenuItem(frm, 2).PerformClick()).Text)
-        End Using
+        Dim chm = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.chm")
+        IO.File.Move(chm, chm & ".away")
+        Try
+            Using frm = Start()
+                Assert.Equal("警告", Modal(Sub() MenuItem(frm, 2).PerformClick()).Text)
+            End Using
+        Finally
+            IO.File.Move(chm & ".away", chm)
+        End Try
     End Sub
 End Class
