@@ -44,10 +44,9 @@ Public Class StartAndHelpTests
         Dim record = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.txt")
         Dim viewer = IO.Path.Combine(IO.Path.GetTempPath(), "memocalc-viewer.sh")
         IO.File.Delete(record)
-        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "readlink -f ""$1"" > " & record & vbLf)
+        IO.File.WriteAllText(viewer, "#!/bin/sh" & vbLf & "echo ""$1"" > " & record & vbLf)
         Process.Start("chmod", "+x " & viewer).WaitForExit()
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", viewer)
-        Environment.CurrentDirectory = dir
         Using frm = Start()
             Assert.Null(Modal(Sub() MenuItem(frm, 2).PerformClick()))
             Dim waited = 0
