@@ -604,7 +604,7 @@ Public Class Form1
     '------------------------------------------------------------
     Private Sub Button_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
-            Call OHTER_Button_MouseDown("P")
+            Call OTHER_Button_MouseDown("P")
         End If
         Call btn_Sleep()
         TextBox2.Focus()
@@ -612,7 +612,7 @@ Public Class Form1
 
     Private Sub BACK_Button_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BACK_Button.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
-            Call OHTER_Button_MouseDown("B")
+            Call OTHER_Button_MouseDown("B")
         End If
         Call btn_Sleep()
         TextBox2.Focus()
@@ -620,7 +620,7 @@ Public Class Form1
 
     Private Sub TEN_Button_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TEN_Button.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
-            Call OHTER_Button_MouseDown(".")
+            Call OTHER_Button_MouseDown(".")
         End If
         Call btn_Sleep()
         TextBox2.Focus()
@@ -629,7 +629,7 @@ Public Class Form1
     'その他キー押下時の処理
     '   OUKA    押されたボタン
     '--------------------------------------------------------------
-    Private Sub OHTER_Button_MouseDown(ByVal Ouka As String)
+    Private Sub OTHER_Button_MouseDown(ByVal Ouka As String)
         Dim strShosu As String = ""        '小数部分取得用変数
         Dim IntHousu() As String = {"", ""}  '仮数部分取得用変数（初期化）
 
@@ -836,7 +836,7 @@ Public Class Form1
                 Call Keisan_Button_MouseDown()
             ' Keys.Decimal is the numpad point.
             Case Keys.Decimal   '.キー
-                Call OHTER_Button_MouseDown(".")
+                Call OTHER_Button_MouseDown(".")
             ' A plain C clears everything. Ctrl+C never reaches this case because the Ctrl branch
             ' exits first.
             Case Keys.Escape, Keys.Delete, Keys.C 'Escキー,Deleteキー,Cキー
@@ -844,9 +844,9 @@ Public Class Form1
             Case Keys.Home              'Homeキー
                 Call Clear_Button_MouseDown("E")    'E
             Case Keys.Back 'Backspaceキー
-                Call OHTER_Button_MouseDown("B")
+                Call OTHER_Button_MouseDown("B")
             Case Keys.Insert 'Insertキー
-                Call OHTER_Button_MouseDown("P")
+                Call OTHER_Button_MouseDown("P")
         End Select
         e.Handled = True
     End Sub
