@@ -618,7 +618,7 @@ Public Class Form1
         TextBox2.Focus()
     End Sub
 
-    Private Sub TEN_Button_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TEN_Button.MouseDown
+    Private Sub TEN_Button_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TEN_Button.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Call OTHER_Button_MouseDown(".")
         End If
