@@ -708,7 +708,7 @@ Public Class Form1
     '入力ボックス(TextBox2)キーダウンイベント
     '　　キーボードから電卓の操作を行う
     '----------------------------------------------------------------------
-    Private Sub TextBox2_KeyDown1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyDown
+    Private Sub TextBox2_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox2.KeyDown
         ' Setting e.Handled in KeyDown does not stop the character from reaching the box, so the
         ' box is emptied on every key.
         TextBox2.Text = ""

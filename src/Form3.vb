@@ -1,3 +1,3 @@
 Public Class Form3
-    'キーボード一覧(項目はForm1のTextBox2_KeyDown1が処理するキー)
+    'キーボード一覧(項目はForm1のTextBox2_KeyDownが処理するキー)
 End Class
