@@ -40,7 +40,7 @@ Partial Class Form1
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button3 = New System.Windows.Forms.Button()
         Me.Button0 = New System.Windows.Forms.Button()
-        Me.Button = New System.Windows.Forms.Button()
+        Me.SIGN_Button = New System.Windows.Forms.Button()
         Me.TEN_Button = New System.Windows.Forms.Button()
         Me.WARU_Button = New System.Windows.Forms.Button()
         Me.KAKERU_Button = New System.Windows.Forms.Button()
@@ -290,17 +290,17 @@ Partial Class Form1
         Me.Button0.Text = "０"
         Me.Button0.UseVisualStyleBackColor = True
         '
-        'Button
+        'SIGN_Button
         '
-        Me.Button.Font = New System.Drawing.Font("ＭＳ ゴシック", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button.Location = New System.Drawing.Point(73, 288)
-        Me.Button.Name = "Button"
-        Me.Button.Size = New System.Drawing.Size(60, 28)
-        Me.Button.TabIndex = 0
-        Me.Button.TabStop = False
-        Me.Button.Tag = "モニターの値を＋、－します,INSERT"
-        Me.Button.Text = "+/-"
-        Me.Button.UseVisualStyleBackColor = True
+        Me.SIGN_Button.Font = New System.Drawing.Font("ＭＳ ゴシック", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.SIGN_Button.Location = New System.Drawing.Point(73, 288)
+        Me.SIGN_Button.Name = "SIGN_Button"
+        Me.SIGN_Button.Size = New System.Drawing.Size(60, 28)
+        Me.SIGN_Button.TabIndex = 0
+        Me.SIGN_Button.TabStop = False
+        Me.SIGN_Button.Tag = "モニターの値を＋、－します,INSERT"
+        Me.SIGN_Button.Text = "+/-"
+        Me.SIGN_Button.UseVisualStyleBackColor = True
         '
         'TEN_Button
         '
@@ -610,7 +610,7 @@ Partial Class Form1
         Me.Controls.Add(Me.KAKERU_Button)
         Me.Controls.Add(Me.WARU_Button)
         Me.Controls.Add(Me.TEN_Button)
-        Me.Controls.Add(Me.Button)
+        Me.Controls.Add(Me.SIGN_Button)
         Me.Controls.Add(Me.Button0)
         Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Button2)
@@ -662,7 +662,7 @@ Partial Class Form1
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button0 As System.Windows.Forms.Button
-    Friend WithEvents Button As System.Windows.Forms.Button
+    Friend WithEvents SIGN_Button As System.Windows.Forms.Button
     Friend WithEvents TEN_Button As System.Windows.Forms.Button
     Friend WithEvents WARU_Button As System.Windows.Forms.Button
     Friend WithEvents KAKERU_Button As System.Windows.Forms.Button

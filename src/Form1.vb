@@ -602,7 +602,7 @@ Public Class Form1
     '------------------------------------------------------------
     'その他のキー押下
     '------------------------------------------------------------
-    Private Sub Button_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Button.MouseDown
+    Private Sub SIGN_Button_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SIGN_Button.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Call OTHER_Button_MouseDown("P")
         End If
@@ -995,13 +995,13 @@ Public Class Form1
         Label6.Visible = False
     End Sub
 
-    Private Sub Button_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button.MouseHover
-        Label6.Text = Button.Tag.ToString().Split(",")(0) & vbCrLf & Button.Tag.ToString().Split(",")(1)
-        Label6.Location = New Point(Button.Location.X, Button.Location.Y + Button.Size.Height)
+    Private Sub SIGN_Button_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles SIGN_Button.MouseHover
+        Label6.Text = SIGN_Button.Tag.ToString().Split(",")(0) & vbCrLf & SIGN_Button.Tag.ToString().Split(",")(1)
+        Label6.Location = New Point(SIGN_Button.Location.X, SIGN_Button.Location.Y + SIGN_Button.Size.Height)
         Label6.Visible = True
     End Sub
 
-    Private Sub Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button.MouseLeave
+    Private Sub SIGN_Button_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles SIGN_Button.MouseLeave
         Label6.Visible = False
     End Sub
 

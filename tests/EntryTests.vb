@@ -58,7 +58,7 @@ Public Class EntryTests
     Sub SignChange_ByButtonAndInsert_KeepsDecimalEntry()
         Using frm = Start()
             Press(frm, Keys.D1, Keys.Decimal)
-            Click(frm, "Button")
+            Click(frm, "SIGN_Button")
             Press(frm, Keys.D5)
             Assert.Equal("-1.5", Shown(frm))
             Press(frm, Keys.Insert)
