@@ -492,13 +492,9 @@ Public Class Form1
     '   OUKA    押されたボタン
     '--------------------------------------------------------------------
     Private Sub Enzan_Button_MouseDown(ByVal Ouka As String)
-        Dim Schk As String = ""
-
         '-----計算結果が99999999999.超えてエラーの場合は何もしない
         If cls1.Err Then Exit Sub
         '-----計算結果が99999999999.超えてエラーの場合は何もしない
-
-        Schk = Ouka
 
         '直前が＝でない場合にのみ計算を行う
         If cls1.Sahen = "" Then
@@ -525,7 +521,7 @@ Public Class Form1
 
 
         cls1.Syoki = True
-        cls1.Enzan = Schk
+        cls1.Enzan = Ouka
         Select Case cls1.Enzan
             Case "+"
                 TextBox3.Text = "＋　　　　　"
