@@ -348,7 +348,7 @@ Public Class Form1
                 ' how many decimals fit in 12 digits. Example: 1234.56789 has 4 integer digits, so
                 ' 8 decimals are kept.
                 Dim FixLength As Integer = CStr(Fix(Math.Abs(cls1.Hyoji))).Length
-                FixLength = 12 - FixLength
+                FixLength = cls1.Hyoji_Keta - FixLength
                 Dim FormatStr As String = "0."
                 ' The loop runs 0 To FixLength, so it appends FixLength + 1 zeros. That is one
                 ' more than the rounding keeps, so the format never cuts the rounded value.
@@ -1245,7 +1245,7 @@ Public Class Form1
                     ' This follows the same digit rule as recall, and 0.5 counts as one integer
                     ' digit.
                     Dim FixLengthPaste As Integer = CStr(Fix(Math.Abs(cls1.Hyoji))).Length
-                    FixLengthPaste = 12 - FixLengthPaste
+                    FixLengthPaste = cls1.Hyoji_Keta - FixLengthPaste
                     Dim FormatStr As String = "0."
                     For i As Integer = 0 To FixLengthPaste
                         FormatStr = FormatStr & "0"
@@ -1263,7 +1263,7 @@ Public Class Form1
                     Dim dispv() As String = disp.Split(".")
                     Housu = System.Math.Abs(Decimal.Parse(dispv(0)))
                     'ｵｰﾊﾞｰﾌﾛｰの場合
-                    If Housu.ToString().Length > 12 Then   '仮数桁数
+                    If Housu.ToString().Length > cls1.Hyoji_Keta Then   '仮数桁数
                         TextBox1.Text = "ｵｰﾊﾞｰﾌﾛｰ"
                         TextBox1.ForeColor = Color.Black
                         cls1.Back = False
