@@ -355,14 +355,14 @@ Public Class Form1
                 For i As Integer = 0 To FixLength
                     FormatStr = FormatStr & "0"
                 Next i
-                Dim dividor As Decimal = 10 ^ FixLength
+                Dim divisor As Decimal = 10 ^ FixLength
                 ' Ceiling for positives and Floor otherwise both round away from zero at FixLength
                 ' decimals. Only disp is rounded; Hyoji keeps the stored memory value, and disp is
                 ' used only to count decimals.
                 If cls1.Hyoji > 0 Then
-                    disp = Format(Math.Ceiling(cls1.Hyoji * dividor) / dividor, FormatStr)
+                    disp = Format(Math.Ceiling(cls1.Hyoji * divisor) / divisor, FormatStr)
                 Else
-                    disp = Format(Math.Floor(cls1.Hyoji * dividor) / dividor, FormatStr)
+                    disp = Format(Math.Floor(cls1.Hyoji * divisor) / divisor, FormatStr)
                 End If
                 Dim dispv() As String = disp.Split(".")
                 ' Trailing zeros are dropped so that the count covers only significant decimals.
@@ -1250,14 +1250,14 @@ Public Class Form1
                     For i As Integer = 0 To FixLengthPaste
                         FormatStr = FormatStr & "0"
                     Next i
-                    Dim dividor As Decimal = 10 ^ FixLengthPaste
+                    Dim divisor As Decimal = 10 ^ FixLengthPaste
                     If cls1.Hyoji > 0 Then
                         ' Rounding away from zero happens only in disp, to count decimals; Hyoji
                         ' keeps the parsed value. Example: 0.1234567890129 keeps 11 decimals,
                         ' giving 0.12345678902.
-                        disp = Format(Math.Ceiling(cls1.Hyoji * dividor) / dividor, FormatStr)
+                        disp = Format(Math.Ceiling(cls1.Hyoji * divisor) / divisor, FormatStr)
                     Else
-                        disp = Format(Math.Floor(cls1.Hyoji * dividor) / dividor, FormatStr)
+                        disp = Format(Math.Floor(cls1.Hyoji * divisor) / divisor, FormatStr)
                     End If
 
                     Dim dispv() As String = disp.Split(".")
