@@ -155,9 +155,7 @@ Public Class CalcEngine
     ''' </summary>
     Public Sub Keisan()
         Dim decKeka As Decimal = 0
-        ' This local hides the field of the same name, so the object's error flag is set through
-        ' Me.bolErr.
-        Dim bolErr As Boolean = False
+        Dim bolOverflow As Boolean = False
         Dim intKeta As Integer
         Dim str1 As String = ""
         Dim ary1() As String
@@ -184,9 +182,9 @@ Public Class CalcEngine
             Case Else
                 Exit Sub
         End Select
-        Keka_Check(decKeka, bolErr, str1)
+        Keka_Check(decKeka, bolOverflow, str1)
         ' Overflow also leaves the display unchanged.
-        If bolErr = True Then
+        If bolOverflow = True Then
             Me.bolErr = True
             strErrHyoji = "ｵｰﾊﾞｰﾌﾛｰ"
             Exit Sub
