@@ -6,14 +6,14 @@ Imports System.Reflection
 ''' </summary>
 Public Class ExecutableInfo
     Private objIco As Icon
-    Private var As System.Diagnostics.FileVersionInfo
+    Private objVerInfo As System.Diagnostics.FileVersionInfo
     Public Sub New()
         Dim SrcAsm As Assembly = System.Reflection.Assembly.GetExecutingAssembly
         ' If no resource has this name, the stream is Nothing and the Icon constructor throws.
         Dim st As Stream = SrcAsm.GetManifestResourceStream("MemoCalc.Icon1.ico")
         objIco = New Icon(st)
         st.Close()
-        var = System.Diagnostics.FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location)
+        objVerInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(Assembly.GetExecutingAssembly.Location)
 
     End Sub
     Public ReadOnly Property Icon() As Icon
@@ -23,22 +23,22 @@ Public Class ExecutableInfo
     End Property
     Public ReadOnly Property FileVersion() As String
         Get
-            Return var.FileVersion
+            Return objVerInfo.FileVersion
         End Get
     End Property
     Public ReadOnly Property Copyright() As String
         Get
-            Return var.LegalCopyright
+            Return objVerInfo.LegalCopyright
         End Get
     End Property
     Public ReadOnly Property ProductName() As String
         Get
-            Return var.ProductName
+            Return objVerInfo.ProductName
         End Get
     End Property
     Public ReadOnly Property Comments() As String
         Get
-            Return var.Comments
+            Return objVerInfo.Comments
         End Get
     End Property
 End Class
