@@ -396,8 +396,8 @@ Public Class Form1
 
                 cls1.Keka_Check(Work1, Overflow, strWork2)
                 If Overflow Then    'ｵｰﾊﾞｰﾌﾛｰ処理
-                    ' MemoErr is one flag for both slots. After an overflow, M+ and M- on either
-                    ' slot return at once, and MR shows the overflow, until MC clears the flag.
+                    ' MemoErr is the flag of the selected slot. After an overflow, M+ and M- on that
+                    ' slot return at once, and MR shows the overflow, until MC or MA clears the flag.
                     ListBox1.Items.Item(cls1.Index) = "ｵｰﾊﾞｰﾌﾛｰ"
                     cls1.MemoErr = True
                 Else                '正常処理
@@ -443,7 +443,7 @@ Public Class Form1
                 ' Only the selected slot is zeroed; the other slot keeps its value.
                 cls1.Memo(cls1.Index) = 0
                 ListBox1.Items.Item(cls1.Index) = Me.orgFormat(cls1.Memo(cls1.Index))
-                ' Because MemoErr is shared, clearing either slot re-enables M+ and M- for both.
+                ' Clearing the slot re-enables M+ and M- on it; the other slot keeps its flag.
                 cls1.MemoErr = False
 
             Case "L"    'ListBox操作でlisiboxの選択インデックスを変更後、その値で変数を上書きする
