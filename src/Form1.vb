@@ -836,7 +836,7 @@ Public Class Form1
             ' A plain C clears everything. Ctrl+C never reaches this case because the Ctrl branch
             ' exits first.
             Case Keys.Escape, Keys.Delete, Keys.C 'Escキー,Deleteキー,Cキー
-                Call Clear_Button_MouseDown(("C"))  'C
+                Call Clear_Button_MouseDown("C")  'C
             Case Keys.Home              'Homeキー
                 Call Clear_Button_MouseDown("E")    'E
             Case Keys.Back 'Backspaceキー
