@@ -853,14 +853,12 @@ Public Class Form1
 
         Dim F_dec As String = ""    '小数整形用変数
         Dim Syosu() As String = {"", ""}    '仮数小数点分割用変数（初期化）
-        Dim Int_K As Integer = 0    '仮数桁数
 
         ' The value is grouped with commas and given 11 fixed decimals, then the fraction is cut
         ' to the decimals Omomi tracks. Example: 1234.5 with Omomi 10 gives "1,234.5", and 1234
         ' with Omomi 1 gives "1,234.".
         F_dec = Format(dec, "#,##0.00000000000")           '小数点以下11桁まで取得
         Syosu = F_dec.Split(".")                    '仮数小数点分割
-        Int_K = Syosu(0).Length                     '仮数桁数取得
         Syosu(0) = Syosu(0) & "." & Syosu(1).Substring(0, cls1.Omomi.ToString().Length - 1)    '履歴あり整数(文字列)
         ' The text is padded on the left to Hyoji_Keta + 5 characters, so every value has the same
         ' width in the right-aligned box.
